@@ -1,0 +1,53 @@
+Partial Class TextPad
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonX27 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX28 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX29 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents wordcount As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX30 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX31 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents GlassButton5 As EnhancedGlassButton.GlassButton
+    Friend WithEvents OptionsPanel As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents GlassButton6 As EnhancedGlassButton.GlassButton
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelX3 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents SuperTooltip1 As DevComponents.DotNetBar.SuperTooltip
+    Friend WithEvents ButtonX37 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX32 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX33 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX34 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX35 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX36 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonItem7 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem8 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem3 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem6 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem5 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem9 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem10 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem11 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem4 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem21 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem22 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem23 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem24 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem25 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem26 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem18 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem19 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem20 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem12 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem13 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem14 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem15 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem16 As DevComponents.DotNetBar.ButtonItem
+End Class

@@ -1,0 +1,55 @@
+Partial Class TextPad
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GlassButton1 As EnhancedGlassButton.GlassButton
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents startpanel As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents TabControl1 As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanel2 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabItem2 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel1 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabItem1 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel4 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabItem4 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents RichTextBoxPrintCtrl1 As ProBaseAdvancedTextBox.ProBaseAdvancedTextBox.RichTextBoxPrintCtrl
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents ButtonX6 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX5 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX4 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX7 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX9 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX8 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ComboBoxEx1 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents ButtonX12 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents ButtonX11 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX13 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX14 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX15 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX19 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX18 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX17 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX16 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ColorPickerButton1 As DevComponents.DotNetBar.ColorPickerButton
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents GlassButton2 As EnhancedGlassButton.GlassButton
+    Friend WithEvents GlassButton3 As EnhancedGlassButton.GlassButton
+    Friend WithEvents ButtonX22 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX21 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents PanelEx3 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents PanelEx4 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ButtonX25 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX24 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX23 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX26 As DevComponents.DotNetBar.ButtonX
+End Class
