@@ -8,12 +8,6 @@ Partial Public Class TextPad
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Declared without Ansi or Unicode, so VB passes pv as an ANSI string. That is why the path
-    ''' flag is 2, the ANSI-path form. Declaring it Unicode would need the wide-path flag instead,
-    ''' or the shell would read the path in the wrong encoding.
-    ''' </summary>
-    Private Declare Sub SHAddToRecentDocs Lib "shell32.dll" (ByVal uFlags As Int32, ByVal pv As String)
-    ''' <summary>
     ''' Tells SHAddToRecentDocs that pv is a file path rather than an item ID list. Passing Nothing
     ''' for pv clears the recent list instead of adding to it.
     ''' </summary>
