@@ -189,10 +189,10 @@ Partial Public Class TextPad
             End If
             If RichTextBoxPrintCtrl1.SelectionFont.Strikeout Then
                 ButtonX19.Checked = True
-                ButtonItem49.Checked = True
+                ButtonItem52.Checked = True
             Else
                 ButtonX19.Checked = False
-                ButtonItem49.Checked = False
+                ButtonItem52.Checked = False
             End If
         Catch ex As Exception
 
@@ -218,7 +218,7 @@ Partial Public Class TextPad
         startpanel.Hide()
     End Sub
 
-    Private Sub GlassButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GlassButton3.Click
+    Private Sub GlassButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim SaveFileDialog1 As New SaveFileDialog
         SaveFileDialog1.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -232,7 +232,7 @@ Partial Public Class TextPad
         Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName.ToString
     End Sub
 
-    Private Sub GlassButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GlassButton4.Click
+    Private Sub GlassButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim SaveFileDialog1 As New OpenFileDialog
         SaveFileDialog1.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
         ' The recent list, title and start panel change before the file is read, so they are
@@ -248,7 +248,7 @@ Partial Public Class TextPad
 
     End Sub
 
-    Private Sub ButtonX4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX4.Click
+    Private Sub ButtonX4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim SaveFileDialog1 As New SaveFileDialog
         SaveFileDialog1.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -259,7 +259,7 @@ Partial Public Class TextPad
         Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName.ToString
     End Sub
 
-    Private Sub ButtonX6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX6.Click
+    Private Sub ButtonX6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim SaveFileDialog1 As New OpenFileDialog
         SaveFileDialog1.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -290,10 +290,10 @@ Partial Public Class TextPad
 
     Private Sub ButtonX26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX26.Click
         If RichTextBoxPrintCtrl1.WordWrap = True Then
-            ' The checked state is set to the opposite of WordWrap; WordWrap itself is not changed
-            ' here.
+            RichTextBoxPrintCtrl1.WordWrap = False
             ButtonX26.Checked = False
         ElseIf RichTextBoxPrintCtrl1.WordWrap = False Then
+            RichTextBoxPrintCtrl1.WordWrap = True
             ButtonX26.Checked = True
         End If
     End Sub

@@ -235,7 +235,7 @@ Partial Public Class TextPad
 
     End Sub
     'Open SaveDialog
-    Private Sub ButtonX1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
+    Private Sub ButtonX1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click, GlassButton3.Click, ButtonX4.Click
         ' The filter lists display text and pattern in pairs. With the default filter index the
         ' first pair is selected, so a name typed without an extension gets .tpf.
         Dim SaveDoc As New SaveFileDialog
@@ -273,7 +273,7 @@ Partial Public Class TextPad
     End Sub
 
     'Open OpenDialog
-    Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
+    Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click, GlassButton4.Click, ButtonX6.Click
         Dim OpenDoc As New OpenFileDialog
         'Filter Files
         OpenDoc.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
