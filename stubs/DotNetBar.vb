@@ -37,6 +37,10 @@ Namespace DevComponents.DotNetBar
         Private ReadOnly dropDown As New ContextMenuStrip()
         Private isChecked As Boolean
 
+        Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+        End Sub
+
         Public Property AntiAlias As Boolean
         Public Property ColorTable As eButtonColor
         Public Property ImageFixedSize As Size
@@ -105,9 +109,13 @@ Namespace DevComponents.DotNetBar
         Inherits Component
 
         Public Sub SetContextMenuEx(ByVal control As Control, ByVal item As ButtonItem)
+            Dim items(item.SubItems.Count - 1) As ToolStripItem
+            item.SubItems.CopyTo(items, 0)
+            Dim menu As New ContextMenuStrip()
+            menu.Items.AddRange(items)
             AddHandler control.MouseUp,
                 Sub(sender As Object, e As MouseEventArgs)
-                    If e.Button = MouseButtons.Right Then item.DropDown.Show(control, e.Location)
+                    If e.Button = MouseButtons.Right Then menu.Show(control, e.Location)
                 End Sub
         End Sub
     End Class
@@ -220,6 +228,10 @@ Namespace DevComponents.DotNetBar.Controls
     ''' <summary>A track bar that keeps a Text and a background style.</summary>
     Public Class Slider
         Inherits TrackBar
+
+        Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+        End Sub
 
         Public ReadOnly Property BackgroundStyle As New ElementStyle()
         Public Property Style As eDotNetBarStyle

@@ -1,0 +1,131 @@
+Imports System.IO
+Imports System.Drawing.Printing
+Imports System.Linq
+
+''' <summary>The rules, branches and error paths that the jobs rest on.</summary>
+Public Class RuleTests
+    Implements IDisposable
+
+    Private ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "telvevik-" & Guid.NewGuid().ToString("N"))).FullName
+
+    Public Sub New()
+        Fresh()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(Folder, True)
+    End Sub
+
+    Private Shared ReadOnly Property Editor As RichTextBox
+        Get
+            Return Pad.RichTextBoxPrintCtrl1
+        End Get
+    End Property
+
+    <Fact>
+    Public Sub StyleTogglesApplyOneStyleAtATimeAndFollowTheSelection()
+        TypeAndSelect("styled")
+        Click(Pad.ButtonX16)
+        Click(Pad.ButtonX17)
+        Assert.Equal(FontStyle.Italic, Read(Function() Editor.SelectionFont.Style))
+        Assert.False(Read(Function() Pad.ButtonX16.Checked))
+        Assert.True(Read(Function() Pad.ButtonX17.Checked))
+        Click(Pad.ButtonX19)
+        Assert.Equal(FontStyle.Strikeout, Read(Function() Editor.SelectionFont.Style))
+        Assert.True(Read(Function() Pad.ButtonItem52.Checked))
+        Assert.False(Read(Function() Pad.ButtonItem49.Checked))
+    End Sub
+
+    <Fact>
+    Public Sub SizeItemsTakeTheFirstCheckedStyle()
+        TypeAndSelect("sized")
+        OnUi(Sub()
+                 Pad.ComboBoxEx1.SelectedIndex = 0
+                 Pad.ButtonX17.Checked = True
+                 Pad.ButtonX19.Checked = True
+                 Pad.ButtonItem30.PerformClick()
+             End Sub)
+        Assert.Equal(48.0F, Read(Function() Editor.SelectionFont.Size))
+        Assert.Equal(FontStyle.Italic, Read(Function() Editor.SelectionFont.Style))
+        OnUi(Sub()
+                 Pad.ButtonX16.Checked = True
+                 Pad.ButtonItem31.PerformClick()
+             End Sub)
+        Assert.Equal(FontStyle.Bold, Read(Function() Editor.SelectionFont.Style))
+        Assert.Equal(36.0F, Read(Function() Editor.SelectionFont.Size))
+    End Sub
+
+    <Fact>
+    Public Sub OpenAndSaveKeepTextFilesPlainAndOtherFilesRich()
+        Dim plain = Path.Combine(Folder, "plain.txt")
+        Dim rich = Path.Combine(Folder, "rich.rtf")
+        TypeAndSelect("kept words")
+        ClickModal(Pad.ButtonX4)
+        AnswerFileDialog(plain)
+        Assert.Equal("kept words", File.ReadAllText(plain).TrimEnd())
+        Click(Pad.GlassButton1)
+        ClickModal(Pad.GlassButton3)
+        AnswerFileDialog(rich)
+        Assert.StartsWith("{\rtf", File.ReadAllText(rich))
+
+        File.WriteAllText(plain, "{\rtf1 not rich}")
+        ClickModal(Pad.ButtonX6)
+        AnswerFileDialog(plain)
+        Assert.Equal("{\rtf1 not rich}", Read(Function() Editor.Text))
+        Click(Pad.GlassButton1)
+        ClickModal(Pad.GlassButton4)
+        AnswerFileDialog(rich)
+        Assert.Equal("kept words", Read(Function() Editor.Text.TrimEnd()))
+        Assert.Equal(rich, File.ReadAllLines(Path.Combine(Environment.GetEnvironmentVariable("HOME"), ".recent-documents")).Last())
+    End Sub
+
+    <Fact>
+    Public Sub FindSaysWhenTheTextIsNotThere()
+        TypeAndSelect("hello world")
+        OnUi(Sub() Editor.Select(1, 2))
+        ClickModal(Pad.ButtonX28)
+        AnswerInput("absent")
+        Assert.Equal("Text not found", AnswerMessage())
+        Assert.Equal(1, Read(Function() Editor.SelectionStart))
+        Assert.Equal(2, Read(Function() Editor.SelectionLength))
+    End Sub
+
+    <Fact>
+    Public Sub WordCountTakesARunOfSpacesAsOneGap()
+        TypeAndSelect("   one    two three   ")
+        Assert.Equal("3", Read(Function() Pad.wordcount.Text))
+    End Sub
+
+    <Fact>
+    Public Sub PrintRunsOverSeveralPagesAndASecondPrintStartsAgain()
+        TypeAndSelect(String.Join(" ", Enumerable.Repeat("Many words to fill several printed pages.", 600)))
+        Dim pages = Read(Function()
+                             Dim counts As New List(Of Integer)
+                             Dim preview As New PreviewPrintController()
+                             Dim printer = Pad.PrintDocument1.PrintController
+                             Pad.PrintDocument1.PrintController = preview
+                             Try
+                                 For i As Integer = 1 To 2
+                                     Pad.PrintDocument1.Print()
+                                     counts.Add(preview.GetPreviewPageInfo().Length)
+                                 Next
+                             Finally
+                                 Pad.PrintDocument1.PrintController = printer
+                             End Try
+                             Return counts
+                         End Function)
+        Assert.True(pages(0) > 1)
+        Assert.Equal(pages(0), pages(1))
+    End Sub
+
+    <Fact>
+    Public Sub UndoRedoSpeechAndPreviewWaitForSomethingToActOn()
+        Assert.False(Read(Function() Pad.ButtonX21.Enabled))
+        Assert.False(Read(Function() Pad.ButtonX22.Enabled))
+        Assert.False(Read(Function() Pad.ButtonX39.Enabled))
+        Assert.False(Read(Function() Pad.ButtonX29.Enabled))
+        TypeAndSelect("something")
+        Assert.True(Read(Function() Pad.ButtonX39.Enabled))
+        Assert.True(Read(Function() Pad.ButtonX29.Enabled))
+    End Sub
+End Class
