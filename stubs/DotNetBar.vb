@@ -111,6 +111,7 @@ Namespace DevComponents.DotNetBar
         Public Sub SetContextMenuEx(ByVal control As Control, ByVal item As ButtonItem)
             Dim items(item.SubItems.Count - 1) As ToolStripItem
             item.SubItems.CopyTo(items, 0)
+            item.SubItems.Clear()
             Dim menu As New ContextMenuStrip()
             menu.Items.AddRange(items)
             AddHandler control.MouseUp,

@@ -4,7 +4,6 @@ Imports System.Diagnostics
 Namespace System.Speech.Synthesis
 
     Public Class SpeechSynthesizer
-        Implements IDisposable
 
         Private speaker As Process
 
@@ -21,10 +20,6 @@ Namespace System.Speech.Synthesis
         ''' <summary>Ends the speech that is still going on.</summary>
         Public Sub SpeakAsyncCancelAll()
             If speaker IsNot Nothing AndAlso Not speaker.HasExited Then speaker.Kill()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            SpeakAsyncCancelAll()
         End Sub
     End Class
 

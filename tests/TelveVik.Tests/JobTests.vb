@@ -159,12 +159,12 @@ Public Class JobTests
     Public Sub ContextMenuOpensOnRightClickAndStylesAndAligns()
         TypeAndSelect("menu")
         OnUi(Sub() GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Editor, {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)}))
-        Assert.True(Read(Function() Pad.ItemContainer1.Owner.Visible))
+        Assert.True(Read(Function() Pad.ItemContainer1.GetCurrentParent().Visible))
         Click(Pad.ButtonItem47)
         Assert.Equal(FontStyle.Italic, Read(Function() Editor.SelectionFont.Style))
         Click(Pad.ButtonItem51)
         Assert.Equal(HorizontalAlignment.Right, Read(Function() Editor.SelectionAlignment))
-        OnUi(Sub() Pad.ItemContainer1.Owner.Hide())
+        OnUi(Sub() Pad.ItemContainer1.GetCurrentParent().Hide())
     End Sub
 
     <Fact>
