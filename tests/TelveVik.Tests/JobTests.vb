@@ -4,27 +4,7 @@ Imports System.Threading.Tasks
 
 ''' <summary>One short test for each job of the program, driven through its own window.</summary>
 Public Class JobTests
-    Implements IDisposable
-
-    Private ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "telvevik-" & Guid.NewGuid().ToString("N"))).FullName
-
-    Public Sub New()
-        Fresh()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Directory.Delete(Folder, True)
-    End Sub
-
-    Private Shared ReadOnly Property Editor As RichTextBox
-        Get
-            Return Pad.RichTextBoxPrintCtrl1
-        End Get
-    End Property
-
-    Private Shared Function LastRecentDocument() As String
-        Return File.ReadAllLines(Path.Combine(Environment.GetEnvironmentVariable("HOME"), ".recent-documents")).Last()
-    End Function
+    Inherits EditorTest
 
     <Fact>
     Public Sub MenuButtonShowsAndHidesTheStartPanel()
@@ -53,9 +33,7 @@ Public Class JobTests
         ClickModal(Pad.ButtonX3)
         AnswerFileDialog(file)
         Assert.Equal("plain words", Read(Function() Editor.Text))
-        Assert.Equal("Lumia TextPad - " & file, Read(Function() Pad.Text))
-        Assert.Equal(file, Read(Function() Pad.ListBox1.Items(Pad.ListBox1.Items.Count - 1)))
-        Assert.Equal(file, LastRecentDocument())
+        AssertListedAsRecent(file)
     End Sub
 
     <Fact>
@@ -65,9 +43,7 @@ Public Class JobTests
         ClickModal(Pad.ButtonX1)
         AnswerFileDialog(file)
         Assert.Equal("saved words", IO.File.ReadAllText(file).TrimEnd())
-        Assert.Equal("Lumia TextPad - " & file, Read(Function() Pad.Text))
-        Assert.Equal(file, Read(Function() Pad.ListBox1.Items(Pad.ListBox1.Items.Count - 1)))
-        Assert.Equal(file, LastRecentDocument())
+        AssertListedAsRecent(file)
     End Sub
 
     <Fact>

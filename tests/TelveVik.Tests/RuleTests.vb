@@ -4,23 +4,7 @@ Imports System.Linq
 
 ''' <summary>The rules, branches and error paths that the jobs rest on.</summary>
 Public Class RuleTests
-    Implements IDisposable
-
-    Private ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "telvevik-" & Guid.NewGuid().ToString("N"))).FullName
-
-    Public Sub New()
-        Fresh()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Directory.Delete(Folder, True)
-    End Sub
-
-    Private Shared ReadOnly Property Editor As RichTextBox
-        Get
-            Return Pad.RichTextBoxPrintCtrl1
-        End Get
-    End Property
+    Inherits EditorTest
 
     <Fact>
     Public Sub StyleTogglesApplyOneStyleAtATimeAndFollowTheSelection()
@@ -76,7 +60,7 @@ Public Class RuleTests
         ClickModal(Pad.GlassButton4)
         AnswerFileDialog(rich)
         Assert.Equal("kept words", Read(Function() Editor.Text.TrimEnd()))
-        Assert.Equal(rich, File.ReadAllLines(Path.Combine(Environment.GetEnvironmentVariable("HOME"), ".recent-documents")).Last())
+        AssertListedAsRecent(rich)
     End Sub
 
     <Fact>
