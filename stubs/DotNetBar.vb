@@ -109,6 +109,8 @@ Namespace DevComponents.DotNetBar
         Inherits Component
 
         Public Sub SetContextMenuEx(ByVal control As Control, ByVal item As ButtonItem)
+            ' The sub items move to a menu of their own: an item's own drop-down shown with no bar
+            ' under it fails to paint under Mono, and Mono's Add leaves an item in its old owner.
             Dim items(item.SubItems.Count - 1) As ToolStripItem
             item.SubItems.CopyTo(items, 0)
             item.SubItems.Clear()
@@ -144,7 +146,6 @@ Namespace DevComponents.DotNetBar
     Public Class PanelEx
         Inherits Panel
 
-        <Browsable(True)>
         Public Overrides Property Text As String
             Get
                 Return MyBase.Text
