@@ -21,6 +21,11 @@ Public MustInherit Class EditorTest
         End Get
     End Property
 
+    Protected Shared Sub AssertSelection(ByVal start As Integer, ByVal length As Integer)
+        Assert.Equal(start, Read(Function() Editor.SelectionStart))
+        Assert.Equal(length, Read(Function() Editor.SelectionLength))
+    End Sub
+
     ''' <summary>The file is named in the title, last in Recent Files and last in the shell's recent list.</summary>
     Protected Shared Sub AssertListedAsRecent(ByVal file As String)
         Assert.Equal("Lumia TextPad - " & file, Read(Function() Pad.Text))

@@ -185,13 +185,11 @@ Public Class JobTests
         OnUi(Sub() Editor.Select(2, 4))
         Click(Pad.ButtonX41)
         Assert.Equal("a word here", Read(Function() Editor.Text))
-        Assert.Equal(6, Read(Function() Editor.SelectionStart))
-        Assert.Equal(0, Read(Function() Editor.SelectionLength))
+        AssertSelection(6, 0)
         OnUi(Sub() Editor.Select(7, 4))
         Click(Pad.ButtonX42)
         Assert.Equal("a word here", Read(Function() Editor.Text))
-        Assert.Equal(11, Read(Function() Editor.SelectionStart))
-        Assert.Equal(0, Read(Function() Editor.SelectionLength))
+        AssertSelection(11, 0)
     End Sub
 
     <Fact>
@@ -207,8 +205,7 @@ Public Class JobTests
         OnUi(Sub() Editor.Select(0, 0))
         ClickModal(Pad.ButtonX28)
         AnswerInput("lo w")
-        Assert.Equal(3, Read(Function() Editor.SelectionStart))
-        Assert.Equal(4, Read(Function() Editor.SelectionLength))
+        AssertSelection(3, 4)
     End Sub
 
     <Fact>

@@ -70,8 +70,7 @@ Public Class RuleTests
         ClickModal(Pad.ButtonX28)
         AnswerInput("absent")
         Assert.Equal("Text not found", AnswerMessage())
-        Assert.Equal(1, Read(Function() Editor.SelectionStart))
-        Assert.Equal(2, Read(Function() Editor.SelectionLength))
+        AssertSelection(1, 2)
     End Sub
 
     <Fact>
