@@ -8,6 +8,8 @@ Public Class PrintPreview
     End Sub
 
     Private Sub ButtonX43_Click(sender As System.Object, e As System.EventArgs) Handles ButtonX43.Click
+        ' The preview leaves its own controller on the shared document; this one prints to the printer.
+        TextPad.PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController()
         TextPad.PrintDocument1.Print()
     End Sub
 

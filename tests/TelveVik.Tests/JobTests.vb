@@ -340,11 +340,14 @@ Public Class JobTests
         Dim before = Directory.GetFiles(printed, "*.pdf").Length
         TypeAndSelect("print me")
         Dim preview = OpenPreview()
+        OnUi(Sub() preview.PrintPreviewControl1.Refresh())
         Click(preview.ButtonX43)
         For i As Integer = 1 To 120
             If Directory.GetFiles(printed, "*.pdf").Length > before Then Exit For
             Threading.Thread.Sleep(500)
         Next
         Assert.True(Directory.GetFiles(printed, "*.pdf").Length > before)
+        Settle()
+        Assert.True(Read(Function() Pad.Visible))
     End Sub
 End Class
