@@ -250,9 +250,9 @@ Partial Public Class TextPad
                 ' formatting is dropped.
                 RichTextBoxPrintCtrl1.SaveFile(SaveDoc.FileName, RichTextBoxStreamType.PlainText)
             Else
-                ' .tpf, .rtf and any other extension take this overload, so a .tpf file holds the
-                ' same content as an .rtf file.
-                RichTextBoxPrintCtrl1.SaveFile(SaveDoc.FileName)
+                ' .tpf, .rtf and any other extension are saved as rich text, so a .tpf file holds
+                ' the same content as an .rtf file.
+                RichTextBoxPrintCtrl1.SaveFile(SaveDoc.FileName, RichTextBoxStreamType.RichText)
             End If
 
             'Add file to recent documents

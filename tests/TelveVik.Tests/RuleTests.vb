@@ -42,7 +42,7 @@ Public Class RuleTests
     <Fact>
     Public Sub OpenAndSaveKeepTextFilesPlainAndOtherFilesRich()
         Dim plain = Path.Combine(Folder, "plain.txt")
-        Dim rich = Path.Combine(Folder, "rich.rtf")
+        Dim rich = Path.Combine(Folder, "rich.tpf")
         TypeAndSelect("kept words")
         ClickModal(Pad.ButtonX4)
         AnswerFileDialog(plain)
