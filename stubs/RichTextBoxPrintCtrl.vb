@@ -1,6 +1,6 @@
 ' Stand-in for the ProBaseAdvancedTextBox library, which no package registry serves: a rich text box
 ' that prints its text page by page. Plain text in the control's font stands in for the rich-text
-' renderer of Windows.
+' renderer of Windows. LoadFile raises TextChanged and Redo repaints, as the control does on Windows.
 Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.Windows.Forms
@@ -9,6 +9,21 @@ Namespace ProBaseAdvancedTextBox.ProBaseAdvancedTextBox
 
     Public Class RichTextBoxPrintCtrl
         Inherits RichTextBox
+
+        Public Shadows Sub LoadFile(ByVal path As String)
+            MyBase.LoadFile(path)
+            OnTextChanged(EventArgs.Empty)
+        End Sub
+
+        Public Shadows Sub LoadFile(ByVal path As String, ByVal fileType As RichTextBoxStreamType)
+            MyBase.LoadFile(path, fileType)
+            OnTextChanged(EventArgs.Empty)
+        End Sub
+
+        Public Shadows Sub Redo()
+            MyBase.Redo()
+            Invalidate()
+        End Sub
 
         ''' <summary>
         ''' Draws the text from charFrom on inside the page's margins, as much as fits, and returns

@@ -49,7 +49,7 @@ Public Class JobTests
     <Fact>
     Public Sub DoubleClickOnARecentFileReopensIt()
         Dim file = Path.Combine(Folder, "recent.rtf")
-        TypeAndSelect("remembered")
+        TypeAndSelect("remembered in four words")
         ClickModal(Pad.ButtonX1)
         AnswerFileDialog(file)
         Click(Pad.ButtonX5)
@@ -58,7 +58,8 @@ Public Class JobTests
                  Pad.ListBox1.SelectedItem = file
                  GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Pad.ListBox1, {EventArgs.Empty})
              End Sub)
-        Assert.Equal("remembered", Read(Function() Editor.Text.TrimEnd()))
+        Assert.Equal("remembered in four words", Read(Function() Editor.Text.TrimEnd()))
+        Assert.Equal("4", Read(Function() Pad.wordcount.Text))
         Assert.False(Read(Function() Pad.startpanel.Visible))
     End Sub
 
