@@ -227,7 +227,7 @@ Namespace DevComponents.DotNetBar.Controls
         End Property
     End Class
 
-    ''' <summary>A track bar that keeps a Text and a background style.</summary>
+    ''' <summary>A track bar that shows its Text below the track and keeps a background style.</summary>
     Public Class Slider
         Inherits TrackBar
 
@@ -237,6 +237,16 @@ Namespace DevComponents.DotNetBar.Controls
 
         Public ReadOnly Property BackgroundStyle As New ElementStyle()
         Public Property Style As eDotNetBarStyle
+
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            MyBase.OnTextChanged(e)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, ForeColor, TextFormatFlags.Bottom)
+        End Sub
     End Class
 
 End Namespace
