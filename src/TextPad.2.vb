@@ -61,8 +61,8 @@ Partial Public Class TextPad
     End Sub
 
     ''' <summary>
-    ''' Runs the save prompt and then closes the form. The form only closes from the Yes and No
-    ''' answers, or when there is no text.
+    ''' Runs the save prompt and then closes the form. The form only closes from the Yes answer once
+    ''' the file is saved, the No answer, or when there is no text.
     ''' </summary>
     Private Sub ButtonX1_Click(sender As Object, e As EventArgs)
 
@@ -81,8 +81,11 @@ Partial Public Class TextPad
                 fileSave.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
                 'Show dialog to user
                 If fileSave.ShowDialog() = DialogResult.OK Then
-                    ' Save the document.
-                    RichTextBoxPrintCtrl1.SaveFile(fileSave.FileName)
+                    ' Save the document: a .txt file as plain text, any other as rich text.
+                    RichTextBoxPrintCtrl1.SaveFile(fileSave.FileName, If(IO.Path.GetExtension(fileSave.FileName).ToLowerInvariant = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichText))
+                Else
+                    ' Cancelling the dialog keeps the form open with its text.
+                    Exit Sub
                 End If
 
                 ' Add File to Recent Documents
