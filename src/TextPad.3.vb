@@ -222,11 +222,12 @@ Partial Public Class TextPad
         Dim SaveFileDialog1 As New SaveFileDialog
         SaveFileDialog1.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' SaveFile with only a path writes rich text format whatever extension was chosen in
-            ' the filter.
-            RichTextBoxPrintCtrl1.SaveFile(SaveFileDialog1.FileName)
+            ' A .txt file is written as plain text, any other extension as rich text format.
+            RichTextBoxPrintCtrl1.SaveFile(SaveFileDialog1.FileName, If(IO.Path.GetExtension(SaveFileDialog1.FileName).ToLowerInvariant = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichText))
+        Else
+            Exit Sub
         End If
-        SHAddToRecentDocs(2, RichTextBoxPrintCtrl1.Text)
+        SHAddToRecentDocs(2, SaveFileDialog1.FileName)
         ListBox1.Items.Add(SaveFileDialog1.FileName)
         startpanel.Hide()
         Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName.ToString
@@ -252,9 +253,11 @@ Partial Public Class TextPad
         Dim SaveFileDialog1 As New SaveFileDialog
         SaveFileDialog1.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            RichTextBoxPrintCtrl1.SaveFile(SaveFileDialog1.FileName)
+            RichTextBoxPrintCtrl1.SaveFile(SaveFileDialog1.FileName, If(IO.Path.GetExtension(SaveFileDialog1.FileName).ToLowerInvariant = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichText))
+        Else
+            Exit Sub
         End If
-        SHAddToRecentDocs(2, RichTextBoxPrintCtrl1.Text)
+        SHAddToRecentDocs(2, SaveFileDialog1.FileName)
         ListBox1.Items.Add(SaveFileDialog1.FileName)
         Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName.ToString
     End Sub
