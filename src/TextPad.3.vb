@@ -32,9 +32,10 @@ Partial Public Class TextPad
         capt = 0
     End Sub
 
-    Private Sub ComboBoxEx1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxEx1.SelectedIndexChanged
-        ' The size comes from ButtonX2.Text, which the timer keeps in step with the selection's
-        ' current font size.
+    Private Sub ComboBoxEx1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxEx1.SelectionChangeCommitted
+        ' Only the user's choice of a family applies it; the timer and the selection setting the
+        ' list do not. The size comes from ButtonX2.Text, which the timer keeps in step with the
+        ' selection's current font size.
         RichTextBoxPrintCtrl1.SelectionFont = New Font(ComboBoxEx1.SelectedItem.ToString, ButtonX2.Text)
         Try
             FontDialog1.Font = ComboBoxEx1.SelectedItem

@@ -206,7 +206,11 @@ End Namespace
 
 Namespace DevComponents.DotNetBar.Controls
 
-    ''' <summary>A font list. Its SelectedItem keeps the selection when set to a value not in the list.</summary>
+    ''' <summary>
+    ''' A font list. Its SelectedItem keeps the selection when set to a value not in the list, and
+    ''' clears it when set to Nothing. Every choice by the user raises SelectionChangeCommitted, as
+    ''' on Windows: Mono raises it only for a click in the list, not for keys or the mouse wheel.
+    ''' </summary>
     Public Class ComboBoxEx
         Inherits ComboBox
 
@@ -222,9 +226,15 @@ Namespace DevComponents.DotNetBar.Controls
                 Return MyBase.SelectedItem
             End Get
             Set(ByVal value As Object)
-                If Items.Contains(value) Then MyBase.SelectedItem = value
+                If value Is Nothing OrElse Items.Contains(value) Then MyBase.SelectedItem = value
             End Set
         End Property
+
+        Protected Overrides Sub WndProc(ByRef m As Message)
+            Dim before As Integer = SelectedIndex
+            MyBase.WndProc(m)
+            If SelectedIndex <> before Then OnSelectionChangeCommitted(EventArgs.Empty)
+        End Sub
     End Class
 
     ''' <summary>A track bar that shows its Text below the track and keeps a background style.</summary>

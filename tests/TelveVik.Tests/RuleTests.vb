@@ -40,6 +40,24 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub FontListAppliesOnlyTheUsersChoice()
+        TypeAndSelect("ab cd")
+        Dim family = Read(Function() CStr(Pad.ComboBoxEx1.Items(0)))
+        ChooseFamily(family)
+        OnUi(Sub()
+                 Editor.Select(0, 2)
+                 Editor.SelectionFont = New Font(Editor.Font.FontFamily, 20, FontStyle.Bold)
+                 Editor.Select(0, 5)
+             End Sub)
+        Settle()
+        OnUi(Sub() Editor.Select(0, 2))
+        Settle()
+        Assert.Equal(New Font(Editor.Font.FontFamily, 20, FontStyle.Bold), Read(Function() Editor.SelectionFont))
+        OnUi(Sub() Editor.Select(3, 2))
+        Assert.Equal(family, Read(Function() Editor.SelectionFont.FontFamily.Name))
+    End Sub
+
+    <Fact>
     Public Sub OpenAndSaveKeepTextFilesPlainAndOtherFilesRich()
         Dim plain = Path.Combine(Folder, "plain.txt")
         Dim rich = Path.Combine(Folder, "rich.tpf")

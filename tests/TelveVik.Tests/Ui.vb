@@ -129,6 +129,15 @@ Public Module Ui
         Settle()
     End Sub
 
+    ''' <summary>Picks a family in the font list as a click in its drop-down does.</summary>
+    Public Sub ChooseFamily(ByVal family As String)
+        OnUi(Sub()
+                 Pad.ComboBoxEx1.SelectedItem = family
+                 GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Pad.ComboBoxEx1, {EventArgs.Empty})
+             End Sub)
+        Settle()
+    End Sub
+
     Public Sub ShowTab(ByVal page As TabPage)
         OnUi(Sub() Pad.TabControl1.SelectedTab = page)
     End Sub
