@@ -70,13 +70,15 @@ Partial Public Class TextPad
     End Sub
 
     Private Sub ButtonX16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX16.Click
+        ' SelectionFont is Nothing when the selection spans more than one font; its fonts then
+        ' stay as they are.
+        If RichTextBoxPrintCtrl1.SelectionFont Is Nothing Then Exit Sub
         If ButtonX16.Checked Then
-            ' The style passed replaces the whole style set, so only one of bold, italic,
-            ' underline or strikeout is applied at a time, and unchecking returns the text to
-            ' Regular.
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Bold)
+            ' Bold is added to the selection's style or taken from it, so italic, underline and
+            ' strikeout stay as they are.
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style Or FontStyle.Bold)
         Else
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Regular)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style And Not FontStyle.Bold)
         End If
     End Sub
 
@@ -105,26 +107,29 @@ Partial Public Class TextPad
     End Sub
 
     Private Sub ButtonX17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX17.Click
+        If RichTextBoxPrintCtrl1.SelectionFont Is Nothing Then Exit Sub
         If ButtonX17.Checked Then
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Italic)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style Or FontStyle.Italic)
         Else
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Regular)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style And Not FontStyle.Italic)
         End If
     End Sub
 
     Private Sub ButtonX18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX18.Click
+        If RichTextBoxPrintCtrl1.SelectionFont Is Nothing Then Exit Sub
         If ButtonX18.Checked Then
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Underline)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style Or FontStyle.Underline)
         Else
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Regular)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style And Not FontStyle.Underline)
         End If
     End Sub
 
     Private Sub ButtonX19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX19.Click
+        If RichTextBoxPrintCtrl1.SelectionFont Is Nothing Then Exit Sub
         If ButtonX19.Checked Then
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Strikeout)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style Or FontStyle.Strikeout)
         Else
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Regular)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style And Not FontStyle.Strikeout)
         End If
     End Sub
 

@@ -307,76 +307,81 @@ Partial Public Class TextPad
 
     'Bold
     Private Sub ButtonItem46_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem46.Click
+        ' SelectionFont is Nothing when the selection spans more than one font; its fonts then
+        ' stay as they are.
+        If RichTextBoxPrintCtrl1.SelectionFont Is Nothing Then Exit Sub
         If ButtonX16.Checked = True Then
 
-            ' The style argument replaces the whole style, so making text bold here clears italic,
-            ' underline and strikeout on the selection.
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Bold)
+            ' Only bold is added or taken away; italic, underline and strikeout on the selection stay.
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style Or FontStyle.Bold)
         Else
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Regular)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style And Not FontStyle.Bold)
         End If
         ' This check runs last and replaces the font set by the ButtonX16 check, so
         ' ButtonItem46.Checked alone decides the result.
         If ButtonItem46.Checked = True Then
 
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Bold)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style Or FontStyle.Bold)
         Else
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Regular)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style And Not FontStyle.Bold)
         End If
     End Sub
 
     'Italic
     Private Sub ButtonItem47_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem47.Click
+        If RichTextBoxPrintCtrl1.SelectionFont Is Nothing Then Exit Sub
         If ButtonX17.Checked = True Then
 
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Italic)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style Or FontStyle.Italic)
         Else
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Regular)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style And Not FontStyle.Italic)
 
         End If
         ' This check runs last and replaces the font set by the ButtonX17 check, so
         ' ButtonItem47.Checked alone decides the result.
         If ButtonItem47.Checked = True Then
 
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Italic)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style Or FontStyle.Italic)
         Else
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Regular)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style And Not FontStyle.Italic)
         End If
     End Sub
 
     'Underline
     Private Sub ButtonItem48_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem48.Click
+        If RichTextBoxPrintCtrl1.SelectionFont Is Nothing Then Exit Sub
         If ButtonX18.Checked = True Then
 
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Underline)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style Or FontStyle.Underline)
         Else
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Regular)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style And Not FontStyle.Underline)
 
         End If
         ' This check runs last and replaces the font set by the ButtonX18 check, so
         ' ButtonItem48.Checked alone decides the result.
         If ButtonItem48.Checked = True Then
 
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Underline)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style Or FontStyle.Underline)
         Else
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Regular)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style And Not FontStyle.Underline)
         End If
     End Sub
     'Strikeout 
     Private Sub ButtonItem52_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem52.Click
+        If RichTextBoxPrintCtrl1.SelectionFont Is Nothing Then Exit Sub
         If ButtonX19.Checked = True Then
 
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Strikeout)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style Or FontStyle.Strikeout)
         Else
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Regular)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style And Not FontStyle.Strikeout)
         End If
         ' This check runs last and replaces the font set by the ButtonX19 check, so
         ' ButtonItem52.Checked alone decides the result.
         If ButtonItem52.Checked = True Then
 
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Strikeout)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style Or FontStyle.Strikeout)
         Else
-            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, FontStyle.Regular)
+            RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style And Not FontStyle.Strikeout)
         End If
     End Sub
 

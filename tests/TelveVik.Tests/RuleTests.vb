@@ -7,17 +7,35 @@ Public Class RuleTests
     Inherits EditorTest
 
     <Fact>
-    Public Sub StyleTogglesApplyOneStyleAtATimeAndFollowTheSelection()
+    Public Sub StyleTogglesAddAndTakeAwayOnlyTheirOwnStyleAndFollowTheSelection()
         TypeAndSelect("styled")
         Click(Pad.ButtonX16)
         Click(Pad.ButtonX17)
-        Assert.Equal(FontStyle.Italic, Read(Function() Editor.SelectionFont.Style))
-        Assert.False(Read(Function() Pad.ButtonX16.Checked))
+        Assert.Equal(FontStyle.Bold Or FontStyle.Italic, Read(Function() Editor.SelectionFont.Style))
+        Assert.True(Read(Function() Pad.ButtonX16.Checked))
         Assert.True(Read(Function() Pad.ButtonX17.Checked))
+        Click(Pad.ButtonX16)
         Click(Pad.ButtonX19)
-        Assert.Equal(FontStyle.Strikeout, Read(Function() Editor.SelectionFont.Style))
+        Assert.Equal(FontStyle.Italic Or FontStyle.Strikeout, Read(Function() Editor.SelectionFont.Style))
+        Assert.False(Read(Function() Pad.ButtonX16.Checked))
         Assert.True(Read(Function() Pad.ButtonItem52.Checked))
         Assert.False(Read(Function() Pad.ButtonItem49.Checked))
+    End Sub
+
+    <Fact>
+    Public Sub StyleTogglesLeaveASelectionOfTwoFontsAsItIs()
+        TypeAndSelect("ab cd")
+        OnUi(Sub()
+                 Editor.Select(0, 2)
+                 Editor.SelectionFont = New Font(Editor.Font.FontFamily, 20)
+                 Editor.Select(0, 5)
+             End Sub)
+        Click(Pad.ButtonX16)
+        Click(Pad.ButtonItem46)
+        OnUi(Sub() Editor.Select(0, 2))
+        Assert.Equal(New Font(Editor.Font.FontFamily, 20), Read(Function() Editor.SelectionFont))
+        OnUi(Sub() Editor.Select(3, 2))
+        Assert.Equal(Read(Function() Editor.Font), Read(Function() Editor.SelectionFont))
     End Sub
 
     <Fact>
