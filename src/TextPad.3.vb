@@ -242,15 +242,19 @@ Partial Public Class TextPad
     Private Sub GlassButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim SaveFileDialog1 As New OpenFileDialog
         SaveFileDialog1.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
-        ' The recent list, title and start panel change before the file is read, so they are
-        ' updated even if loading then throws.
+        ' A .txt file is read as plain text and any other as rich text, before the recent list,
+        ' title and start panel change; if loading throws, the user is told and they stay as they are.
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            SHAddToRecentDocs(2, RichTextBoxPrintCtrl1.Text)
+            Try
+                RichTextBoxPrintCtrl1.LoadFile(SaveFileDialog1.FileName, If(IO.Path.GetExtension(SaveFileDialog1.FileName).ToLowerInvariant = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichText))
+            Catch ex As Exception
+                MsgBox(ex.Message)
+                Exit Sub
+            End Try
+            SHAddToRecentDocs(2, SaveFileDialog1.FileName)
             ListBox1.Items.Add(SaveFileDialog1.FileName)
             startpanel.Hide()
             Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName.ToString
-            ' LoadFile with only a path reads the file as rich text format.
-            RichTextBoxPrintCtrl1.LoadFile(SaveFileDialog1.FileName)
         End If
 
     End Sub
@@ -272,16 +276,28 @@ Partial Public Class TextPad
         Dim SaveFileDialog1 As New OpenFileDialog
         SaveFileDialog1.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            SHAddToRecentDocs(2, RichTextBoxPrintCtrl1.Text)
+            Try
+                RichTextBoxPrintCtrl1.LoadFile(SaveFileDialog1.FileName, If(IO.Path.GetExtension(SaveFileDialog1.FileName).ToLowerInvariant = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichText))
+            Catch ex As Exception
+                MsgBox(ex.Message)
+                Exit Sub
+            End Try
+            SHAddToRecentDocs(2, SaveFileDialog1.FileName)
             ListBox1.Items.Add(SaveFileDialog1.FileName)
             Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName.ToString
-            RichTextBoxPrintCtrl1.LoadFile(SaveFileDialog1.FileName)
         End If
     End Sub
 
     Private Sub ListBox1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.DoubleClick
-        ' Recent entries are stored as plain path strings in the list box.
-        RichTextBoxPrintCtrl1.LoadFile(CStr(ListBox1.SelectedItem))
+        ' Recent entries are stored as plain path strings in the list box; a double-click on no
+        ' entry opens nothing, and a file that cannot be read leaves the panel open.
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
+        Try
+            RichTextBoxPrintCtrl1.LoadFile(CStr(ListBox1.SelectedItem), If(IO.Path.GetExtension(CStr(ListBox1.SelectedItem)).ToLowerInvariant = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichText))
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         startpanel.Hide()
     End Sub
 

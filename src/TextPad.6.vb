@@ -277,9 +277,23 @@ Partial Public Class TextPad
         Dim OpenDoc As New OpenFileDialog
         'Filter Files
         OpenDoc.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
-        ' The title, the recent lists and the start panel are updated before the file is read. If
-        ' LoadFile throws, they already name the new file.
+        ' The file is read before the title, the recent lists and the start panel change. If
+        ' LoadFile throws, the user is told and they go on naming the document still open.
         If OpenDoc.ShowDialog = Windows.Forms.DialogResult.OK Then
+            'Load file
+            Try
+                If IO.Path.GetExtension(OpenDoc.FileName).ToLowerInvariant = ".txt" Then
+                    ' Plain-text loading applies only to .txt in any letter case. Every other
+                    ' extension is read by the one-argument overload.
+                    RichTextBoxPrintCtrl1.LoadFile(OpenDoc.FileName, RichTextBoxStreamType.PlainText)
+                Else
+                    RichTextBoxPrintCtrl1.LoadFile(OpenDoc.FileName)
+                End If
+            Catch ex As Exception
+                MsgBox(ex.Message)
+                Exit Sub
+            End Try
+
             'Add recent document
             Dim RecentPath As String = OpenDoc.FileName
             ' Same flag 2 as on save, matching the ANSI path the declaration marshals.
@@ -292,15 +306,6 @@ Partial Public Class TextPad
 
             'Add title to window according to opened file
             Me.Text = "Lumia TextPad - " + OpenDoc.FileName.ToString
-
-            'Load file
-            If IO.Path.GetExtension(OpenDoc.FileName).ToLowerInvariant = ".txt" Then
-                ' Plain-text loading applies only to .txt in any letter case. Every other
-                ' extension is read by the one-argument overload.
-                RichTextBoxPrintCtrl1.LoadFile(OpenDoc.FileName, RichTextBoxStreamType.PlainText)
-            Else
-                RichTextBoxPrintCtrl1.LoadFile(OpenDoc.FileName)
-            End If
 
         End If
     End Sub

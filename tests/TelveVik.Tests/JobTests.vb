@@ -54,10 +54,8 @@ Public Class JobTests
         AnswerFileDialog(file)
         Click(Pad.ButtonX5)
         Click(Pad.GlassButton1)
-        OnUi(Sub()
-                 Pad.ListBox1.SelectedItem = file
-                 GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Pad.ListBox1, {EventArgs.Empty})
-             End Sub)
+        OnUi(Sub() Pad.ListBox1.SelectedItem = file)
+        DoubleClickRecentFiles()
         Assert.Equal("remembered in four words", Read(Function() Editor.Text.TrimEnd()))
         Assert.Equal("4", Read(Function() Pad.wordcount.Text))
         Assert.False(Read(Function() Pad.startpanel.Visible))

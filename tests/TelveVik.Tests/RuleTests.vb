@@ -100,6 +100,30 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub RecentFilesReopenTextFilesPlainAndOpenNothingForNoEntryOrAMissingFile()
+        Dim plain = Path.Combine(Folder, "recent.txt")
+        File.WriteAllText(plain, "{\rtf1 not rich}")
+        ClickModal(Pad.ButtonX3)
+        AnswerFileDialog(plain)
+        Click(Pad.ButtonX5)
+        Click(Pad.GlassButton1)
+        OnUi(Sub() Pad.ListBox1.SelectedItem = plain)
+        DoubleClickRecentFiles()
+        Assert.Equal("{\rtf1 not rich}", Read(Function() Editor.Text))
+
+        Click(Pad.GlassButton1)
+        OnUi(Sub() Pad.ListBox1.ClearSelected())
+        DoubleClickRecentFiles()
+        Assert.True(Read(Function() Pad.startpanel.Visible))
+        File.Delete(plain)
+        OnUi(Sub() Pad.ListBox1.SelectedItem = plain)
+        Pad.BeginInvoke(New Action(AddressOf DoubleClickRecentFiles))
+        Assert.Contains(plain, AnswerMessage())
+        Assert.Equal("{\rtf1 not rich}", Read(Function() Editor.Text))
+        Assert.True(Read(Function() Pad.startpanel.Visible))
+    End Sub
+
+    <Fact>
     Public Sub FindSaysWhenTheTextIsNotThere()
         TypeAndSelect("hello world")
         OnUi(Sub() Editor.Select(1, 2))

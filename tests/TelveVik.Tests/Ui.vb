@@ -138,6 +138,11 @@ Public Module Ui
         Settle()
     End Sub
 
+    ''' <summary>Double-clicks Recent Files on its selected entry, if any.</summary>
+    Public Sub DoubleClickRecentFiles()
+        OnUi(Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Pad.ListBox1, {EventArgs.Empty}))
+    End Sub
+
     Public Sub ShowTab(ByVal page As TabPage)
         OnUi(Sub() Pad.TabControl1.SelectedTab = page)
     End Sub
