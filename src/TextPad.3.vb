@@ -376,8 +376,8 @@ Partial Public Class TextPad
         Dim txt As String
         txt = RichTextBoxPrintCtrl1.Text
         ' Remove white spaces from beginning and end.
-        txt = LTrim(txt)
-        txt = RTrim(txt)
+        txt = txt.TrimStart()
+        txt = txt.TrimEnd()
 
         ' Find the length of the string.
         Dim txt_len As Integer = txt.Length
@@ -389,17 +389,17 @@ Partial Public Class TextPad
         ' Count the words.
         Nword = 0
 
-        ' Only the space character separates words, and a run of spaces counts once. For example,
-        ' "a  b c" has two space runs, so the count is 2 + 1 = 3.
+        ' Any white space separates words, a line break or a tab as well as a space, and a run of
+        ' it counts once. For example, "a  b c" has two space runs, so the count is 2 + 1 = 3.
         While start < txt_len
             ' See if we are at a space between words.
-            If txt(start) = " " Then
+            If Char.IsWhiteSpace(txt(start)) Then
                 ' Count the word before the space.
                 Nword = Nword + 1
                 start = start + 1
 
                 ' Skip the rest of the spaces.
-                While txt(start) = " "
+                While Char.IsWhiteSpace(txt(start))
                     start = start + 1
                 End While
             Else
@@ -407,8 +407,8 @@ Partial Public Class TextPad
                 start = start + 1
             End If
         End While
-        ' The last word has no space after it, so it is added here.
-        Nword = Nword + 1
+        ' The last word has no space after it, so it is added here; an empty text has none.
+        If txt_len > 0 Then Nword = Nword + 1
         wordcount.Text = Nword
     End Sub
     Sub InsertPicture()
@@ -433,6 +433,7 @@ Partial Public Class TextPad
                 ' Cleared first so the pasted bitmap does not stay on the clipboard next to the
                 ' restored text.
                 Clipboard.Clear() ' empty clip board
+                myBitMap.Dispose() ' release the picture file
                 Clipboard.SetText(oldClip) ' set old clip back to old text
             End If
         Catch ex As Exception

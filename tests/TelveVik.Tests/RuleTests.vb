@@ -134,9 +134,11 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub WordCountTakesARunOfSpacesAsOneGap()
+    Public Sub WordCountTakesARunOfWhiteSpaceAsOneGap()
         TypeAndSelect("   one    two three   ")
         Assert.Equal("3", Read(Function() Pad.wordcount.Text))
+        TypeAndSelect("one" & vbLf & vbTab & "two")
+        Assert.Equal("2", Read(Function() Pad.wordcount.Text))
     End Sub
 
     <Fact>
