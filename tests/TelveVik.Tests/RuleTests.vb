@@ -23,19 +23,24 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub StyleTogglesLeaveASelectionOfTwoFontsAsItIs()
+    Public Sub ASelectionAcrossTwoFontsKeepsThemThroughTheFontListAndTheStyleToggles()
         TypeAndSelect("ab cd")
+        Dim family = Read(Function() CStr(Pad.ComboBoxEx1.Items(0)))
+        ChooseFamily(family)
         OnUi(Sub()
                  Editor.Select(0, 2)
-                 Editor.SelectionFont = New Font(Editor.Font.FontFamily, 20)
+                 Editor.SelectionFont = New Font(Editor.Font.FontFamily, 20, FontStyle.Bold)
                  Editor.Select(0, 5)
              End Sub)
+        Settle()
         Click(Pad.ButtonX16)
         Click(Pad.ButtonItem46)
         OnUi(Sub() Editor.Select(0, 2))
-        Assert.Equal(New Font(Editor.Font.FontFamily, 20), Read(Function() Editor.SelectionFont))
+        Settle()
+        Assert.Equal(New Font(Editor.Font.FontFamily, 20, FontStyle.Bold), Read(Function() Editor.SelectionFont))
         OnUi(Sub() Editor.Select(3, 2))
-        Assert.Equal(Read(Function() Editor.Font), Read(Function() Editor.SelectionFont))
+        Assert.Equal(family, Read(Function() Editor.SelectionFont.FontFamily.Name))
+        Assert.Equal(FontStyle.Regular, Read(Function() Editor.SelectionFont.Style))
     End Sub
 
     <Fact>
@@ -55,24 +60,6 @@ Public Class RuleTests
              End Sub)
         Assert.Equal(FontStyle.Bold, Read(Function() Editor.SelectionFont.Style))
         Assert.Equal(36.0F, Read(Function() Editor.SelectionFont.Size))
-    End Sub
-
-    <Fact>
-    Public Sub FontListAppliesOnlyTheUsersChoice()
-        TypeAndSelect("ab cd")
-        Dim family = Read(Function() CStr(Pad.ComboBoxEx1.Items(0)))
-        ChooseFamily(family)
-        OnUi(Sub()
-                 Editor.Select(0, 2)
-                 Editor.SelectionFont = New Font(Editor.Font.FontFamily, 20, FontStyle.Bold)
-                 Editor.Select(0, 5)
-             End Sub)
-        Settle()
-        OnUi(Sub() Editor.Select(0, 2))
-        Settle()
-        Assert.Equal(New Font(Editor.Font.FontFamily, 20, FontStyle.Bold), Read(Function() Editor.SelectionFont))
-        OnUi(Sub() Editor.Select(3, 2))
-        Assert.Equal(family, Read(Function() Editor.SelectionFont.FontFamily.Name))
     End Sub
 
     <Fact>
