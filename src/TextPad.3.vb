@@ -243,7 +243,8 @@ Partial Public Class TextPad
         Dim SaveFileDialog1 As New OpenFileDialog
         SaveFileDialog1.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
         ' A .txt file is read as plain text and any other as rich text, before the recent list,
-        ' title and start panel change; if loading throws, the user is told and they stay as they are.
+        ' title and start panel change; if loading throws, the user is told and they stay as
+        ' they are.
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
                 RichTextBoxPrintCtrl1.LoadFile(SaveFileDialog1.FileName, If(IO.Path.GetExtension(SaveFileDialog1.FileName).ToLowerInvariant = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichText))

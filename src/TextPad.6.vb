@@ -317,7 +317,8 @@ Partial Public Class TextPad
         If RichTextBoxPrintCtrl1.SelectionFont Is Nothing Then Exit Sub
         If ButtonX16.Checked = True Then
 
-            ' Only bold is added or taken away; italic, underline and strikeout on the selection stay.
+            ' Only bold is added or taken away; italic, underline and strikeout on the selection
+            ' stay.
             RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style Or FontStyle.Bold)
         Else
             RichTextBoxPrintCtrl1.SelectionFont = New Font(RichTextBoxPrintCtrl1.SelectionFont, RichTextBoxPrintCtrl1.SelectionFont.Style And Not FontStyle.Bold)
