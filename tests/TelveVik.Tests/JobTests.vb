@@ -132,7 +132,7 @@ Public Class JobTests
     <Fact>
     Public Sub ContextMenuOpensOnRightClickAndStylesAndAligns()
         TypeAndSelect("menu")
-        OnUi(Sub() GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Editor, {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)}))
+        OnUi(Sub() RaiseOn(Editor, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)))
         Assert.True(Read(Function() Pad.ItemContainer1.GetCurrentParent().Visible))
         Click(Pad.ButtonItem47)
         Assert.Equal(FontStyle.Italic, Read(Function() Editor.SelectionFont.Style))
@@ -148,7 +148,7 @@ Public Class JobTests
         Dim dialog = WaitForForm(Function(f) f.Text = "Color")
         Dim picked = Read(Function()
                               Dim swatch = AllControls(dialog).Where(Function(c) c.GetType().Name = "SmallColorControl").ElementAt(2)
-                              GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(swatch, {EventArgs.Empty})
+                              RaiseOn(swatch, "OnClick", EventArgs.Empty)
                               Dim rgb = AllControls(dialog).OfType(Of TextBox)().Skip(3).Select(Function(t) CInt(t.Text)).ToArray()
                               Return Color.FromArgb(rgb(0), rgb(1), rgb(2))
                           End Function)

@@ -129,18 +129,23 @@ Public Module Ui
         Settle()
     End Sub
 
+    ''' <summary>Raises a control's event as its own input handling does, through its protected On... method.</summary>
+    Public Sub RaiseOn(ByVal control As Control, ByVal method As String, ByVal e As EventArgs)
+        control.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {e})
+    End Sub
+
     ''' <summary>Picks a family in the font list as a click in its drop-down does.</summary>
     Public Sub ChooseFamily(ByVal family As String)
         OnUi(Sub()
                  Pad.ComboBoxEx1.SelectedItem = family
-                 GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Pad.ComboBoxEx1, {EventArgs.Empty})
+                 RaiseOn(Pad.ComboBoxEx1, "OnSelectionChangeCommitted", EventArgs.Empty)
              End Sub)
         Settle()
     End Sub
 
     ''' <summary>Double-clicks Recent Files on its selected entry, if any.</summary>
     Public Sub DoubleClickRecentFiles()
-        OnUi(Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Pad.ListBox1, {EventArgs.Empty}))
+        OnUi(Sub() RaiseOn(Pad.ListBox1, "OnDoubleClick", EventArgs.Empty))
     End Sub
 
     Public Sub ShowTab(ByVal page As TabPage)
