@@ -233,7 +233,7 @@ Partial Public Class TextPad
         Else
             Exit Sub
         End If
-        SHAddToRecentDocs(2, SaveFileDialog1.FileName)
+        SHAddToRecentDocs(SHARD_PATH, SaveFileDialog1.FileName)
         ListBox1.Items.Add(SaveFileDialog1.FileName)
         startpanel.Hide()
         Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName.ToString
@@ -252,7 +252,7 @@ Partial Public Class TextPad
                 MsgBox(ex.Message)
                 Exit Sub
             End Try
-            SHAddToRecentDocs(2, SaveFileDialog1.FileName)
+            SHAddToRecentDocs(SHARD_PATH, SaveFileDialog1.FileName)
             ListBox1.Items.Add(SaveFileDialog1.FileName)
             startpanel.Hide()
             Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName.ToString
@@ -268,7 +268,7 @@ Partial Public Class TextPad
         Else
             Exit Sub
         End If
-        SHAddToRecentDocs(2, SaveFileDialog1.FileName)
+        SHAddToRecentDocs(SHARD_PATH, SaveFileDialog1.FileName)
         ListBox1.Items.Add(SaveFileDialog1.FileName)
         Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName.ToString
     End Sub
@@ -283,7 +283,7 @@ Partial Public Class TextPad
                 MsgBox(ex.Message)
                 Exit Sub
             End Try
-            SHAddToRecentDocs(2, SaveFileDialog1.FileName)
+            SHAddToRecentDocs(SHARD_PATH, SaveFileDialog1.FileName)
             ListBox1.Items.Add(SaveFileDialog1.FileName)
             Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName.ToString
         End If

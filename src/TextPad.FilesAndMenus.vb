@@ -257,10 +257,10 @@ Partial Public Class TextPad
 
             'Add file to recent documents
             Dim RecentPath As String = SaveDoc.FileName
-            ' Flag 2 tells the shell that pv holds an ANSI path. This matches the CharSet.Ansi
+            ' SHARD_PATH tells the shell that pv holds an ANSI path. This matches the CharSet.Ansi
             ' marshaling in the declaration, so changing one without the other would give the
             ' shell a wrongly encoded path.
-            SHAddToRecentDocs(2, RecentPath)
+            SHAddToRecentDocs(SHARD_PATH, RecentPath)
             'Add file to recent documents list
             ListBox1.Items.Add(SaveDoc.FileName)
 
@@ -296,8 +296,8 @@ Partial Public Class TextPad
 
             'Add recent document
             Dim RecentPath As String = OpenDoc.FileName
-            ' Same flag 2 as on save, matching the ANSI path the declaration marshals.
-            SHAddToRecentDocs(2, RecentPath)
+            ' Same SHARD_PATH as on save, matching the ANSI path the declaration marshals.
+            SHAddToRecentDocs(SHARD_PATH, RecentPath)
             'Add to recent documents
             ListBox1.Items.Add(OpenDoc.FileName)
 

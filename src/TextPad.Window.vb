@@ -89,7 +89,7 @@ Partial Public Class TextPad
                 End If
 
                 ' Add File to Recent Documents
-                SHAddToRecentDocs(2, fileSave.FileName)
+                SHAddToRecentDocs(SHARD_PATH, fileSave.FileName)
                 'Populate Recent Documents
                 ListBox1.Items.Add(fileSave.FileName)
 
