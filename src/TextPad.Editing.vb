@@ -240,22 +240,22 @@ Partial Public Class TextPad
     End Sub
 
     Private Sub GlassButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim SaveFileDialog1 As New OpenFileDialog
-        SaveFileDialog1.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
+        Dim OpenFileDialog1 As New OpenFileDialog
+        OpenFileDialog1.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
         ' A .txt file is read as plain text and any other as rich text, before the recent list,
         ' title and start panel change; if loading throws, the user is told and they stay as
         ' they are.
-        If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+        If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
-                RichTextBoxPrintCtrl1.LoadFile(SaveFileDialog1.FileName, If(IO.Path.GetExtension(SaveFileDialog1.FileName).ToLowerInvariant = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichText))
+                RichTextBoxPrintCtrl1.LoadFile(OpenFileDialog1.FileName, If(IO.Path.GetExtension(OpenFileDialog1.FileName).ToLowerInvariant = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichText))
             Catch ex As Exception
                 MsgBox(ex.Message)
                 Exit Sub
             End Try
-            SHAddToRecentDocs(SHARD_PATH, SaveFileDialog1.FileName)
-            ListBox1.Items.Add(SaveFileDialog1.FileName)
+            SHAddToRecentDocs(SHARD_PATH, OpenFileDialog1.FileName)
+            ListBox1.Items.Add(OpenFileDialog1.FileName)
             startpanel.Hide()
-            Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName.ToString
+            Me.Text = "Lumia TextPad - " & OpenFileDialog1.FileName.ToString
         End If
 
     End Sub
@@ -274,18 +274,18 @@ Partial Public Class TextPad
     End Sub
 
     Private Sub ButtonX6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim SaveFileDialog1 As New OpenFileDialog
-        SaveFileDialog1.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
-        If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+        Dim OpenFileDialog1 As New OpenFileDialog
+        OpenFileDialog1.Filter = "TextPad Files |*.tpf|Rich Text Files|*.rtf|Text Files|*.txt"
+        If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
-                RichTextBoxPrintCtrl1.LoadFile(SaveFileDialog1.FileName, If(IO.Path.GetExtension(SaveFileDialog1.FileName).ToLowerInvariant = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichText))
+                RichTextBoxPrintCtrl1.LoadFile(OpenFileDialog1.FileName, If(IO.Path.GetExtension(OpenFileDialog1.FileName).ToLowerInvariant = ".txt", RichTextBoxStreamType.PlainText, RichTextBoxStreamType.RichText))
             Catch ex As Exception
                 MsgBox(ex.Message)
                 Exit Sub
             End Try
-            SHAddToRecentDocs(SHARD_PATH, SaveFileDialog1.FileName)
-            ListBox1.Items.Add(SaveFileDialog1.FileName)
-            Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName.ToString
+            SHAddToRecentDocs(SHARD_PATH, OpenFileDialog1.FileName)
+            ListBox1.Items.Add(OpenFileDialog1.FileName)
+            Me.Text = "Lumia TextPad - " & OpenFileDialog1.FileName.ToString
         End If
     End Sub
 
