@@ -14,20 +14,20 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem10.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Blue_Line)
+            Dim myBitMap As New Bitmap(My.Resources.Blue_Line)
 
             ' Only the plain-text format is saved. Pictures, files or rich text that were on the
             ' clipboard are lost once it is overwritten below.
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
             ' SetImage replaces every format on the clipboard, so the old text has to be read
             ' before this line.
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
             ' When the control refuses bitmaps, nothing is inserted, but the clipboard is still
             ' cleared and restored below.
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             ' Clearing first means that if the restore below fails, the clipboard ends up empty
@@ -37,7 +37,7 @@ Partial Public Class TextPad
             ' Clipboard.SetText throws on Nothing or an empty string. If the clipboard held no
             ' text before the click, the handler ends in the empty Catch and leaves the clipboard
             ' empty rather than holding the picture.
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -47,19 +47,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem11.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Blue_Triangle)
+            Dim myBitMap As New Bitmap(My.Resources.Blue_Triangle)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -69,19 +69,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem4.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Red_Square)
+            Dim myBitMap As New Bitmap(My.Resources.Red_Square)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -91,19 +91,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem12.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Red_Circle)
+            Dim myBitMap As New Bitmap(My.Resources.Red_Circle)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -113,19 +113,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem13.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Red_Line)
+            Dim myBitMap As New Bitmap(My.Resources.Red_Line)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -135,19 +135,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem14.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Red_Triangle)
+            Dim myBitMap As New Bitmap(My.Resources.Red_Triangle)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -157,19 +157,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem5.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Green_Square)
+            Dim myBitMap As New Bitmap(My.Resources.Green_Square)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -179,19 +179,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem15.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Green_Circle)
+            Dim myBitMap As New Bitmap(My.Resources.Green_Circle)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -201,19 +201,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem16.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Green_Line)
+            Dim myBitMap As New Bitmap(My.Resources.Green_Line)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -223,19 +223,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem17.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Green_Triangle)
+            Dim myBitMap As New Bitmap(My.Resources.Green_Triangle)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -245,19 +245,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem6.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Yellow_Square)
+            Dim myBitMap As New Bitmap(My.Resources.Yellow_Square)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -267,19 +267,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem18.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Yellow_Circle)
+            Dim myBitMap As New Bitmap(My.Resources.Yellow_Circle)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -289,19 +289,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem19.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Yellow_Line)
+            Dim myBitMap As New Bitmap(My.Resources.Yellow_Line)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -311,19 +311,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem20.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Yellow_Triangle)
+            Dim myBitMap As New Bitmap(My.Resources.Yellow_Triangle)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -333,19 +333,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem7.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.White_Square)
+            Dim myBitMap As New Bitmap(My.Resources.White_Square)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -355,19 +355,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem21.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.White_Circle)
+            Dim myBitMap As New Bitmap(My.Resources.White_Circle)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -377,19 +377,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem22.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.White_Line)
+            Dim myBitMap As New Bitmap(My.Resources.White_Line)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -399,19 +399,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem23.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.White_Triangle)
+            Dim myBitMap As New Bitmap(My.Resources.White_Triangle)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -421,19 +421,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem8.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Black_Square)
+            Dim myBitMap As New Bitmap(My.Resources.Black_Square)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -443,19 +443,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem24.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Black_Circle)
+            Dim myBitMap As New Bitmap(My.Resources.Black_Circle)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -465,19 +465,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem25.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Black_Line)
+            Dim myBitMap As New Bitmap(My.Resources.Black_Line)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
@@ -487,19 +487,19 @@ Partial Public Class TextPad
     ''' </summary>
     Private Sub ButtonItem26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem26.Click
         Try
-            Dim imgx As New Bitmap(My.Resources.Black_Triangle)
+            Dim myBitMap As New Bitmap(My.Resources.Black_Triangle)
 
-            Dim xoldClipValue = Clipboard.GetData(DataFormats.Text)
+            Dim oldClip = Clipboard.GetData(DataFormats.Text)
 
-            Clipboard.SetImage(imgx)
-            Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If RichTextBoxPrintCtrl1.CanPaste(Format) Then
-                RichTextBoxPrintCtrl1.Paste(Format)
+            Clipboard.SetImage(myBitMap)
+            Dim forBM As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+            If RichTextBoxPrintCtrl1.CanPaste(forBM) Then
+                RichTextBoxPrintCtrl1.Paste(forBM)
             End If
 
             Clipboard.Clear()
 
-            Clipboard.SetText(xoldClipValue)
+            Clipboard.SetText(oldClip)
         Catch ex As Exception
         End Try
     End Sub
