@@ -32,7 +32,7 @@ Partial Public Class TextPad
         capt = 0
     End Sub
 
-    Private Sub ComboBoxEx1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxEx1.SelectionChangeCommitted
+    Private Sub ComboBoxEx1_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxEx1.SelectionChangeCommitted
         ' Only the user's choice of a family applies it; the timer and the selection setting the
         ' list do not. The size comes from ButtonX2.Text, which the timer keeps in step with the
         ' selection's current font size.
