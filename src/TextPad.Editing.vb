@@ -13,8 +13,8 @@ Partial Public Class TextPad
     Private Sub PictureBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' Remember where the picture box was grabbed, in its own coordinates, so the form can move
         ' by the distance the mouse has travelled since.
-        a = e.X
-        b = e.Y
+        grabX = e.X
+        grabY = e.Y
         capt = 1
     End Sub
 
@@ -22,13 +22,13 @@ Partial Public Class TextPad
         If capt = 1 Then
             ' Moves the form by the pointer's offset from the grab point, keeping that point under
             ' the cursor while the button is held.
-            Me.Location = New Point(Location.X + (e.X - a), Location.Y + (e.Y - b))
+            Me.Location = New Point(Location.X + (e.X - grabX), Location.Y + (e.Y - grabY))
         End If
     End Sub
 
     Private Sub PictureBox1_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' Applies the last movement before the drag flag is cleared.
-        Me.Location = New Point(Location.X + (e.X - a), Location.Y + (e.Y - b))
+        Me.Location = New Point(Location.X + (e.X - grabX), Location.Y + (e.Y - grabY))
         capt = 0
     End Sub
 

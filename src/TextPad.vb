@@ -23,8 +23,8 @@ Partial Public Class TextPad
     Public Shared Function DwmExtendFrameIntoClientArea(ByVal hWnd As IntPtr, ByRef pMarinset As MARGINS) As Integer
     End Function
     Dim checkPrint As Integer
-    Public a
-    Public b
+    Public grabX
+    Public grabY
     ''' <summary>
     ''' Declared without As, so this field and the two above hold Object and every use of them is
     ''' late-bound. That compiles only with Option Strict Off.
