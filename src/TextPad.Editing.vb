@@ -236,7 +236,7 @@ Partial Public Class TextPad
         SHAddToRecentDocs(SHARD_PATH, SaveFileDialog1.FileName)
         ListBox1.Items.Add(SaveFileDialog1.FileName)
         startpanel.Hide()
-        Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName.ToString
+        Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName
     End Sub
 
     Private Sub GlassButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -255,7 +255,7 @@ Partial Public Class TextPad
             SHAddToRecentDocs(SHARD_PATH, OpenFileDialog1.FileName)
             ListBox1.Items.Add(OpenFileDialog1.FileName)
             startpanel.Hide()
-            Me.Text = "Lumia TextPad - " & OpenFileDialog1.FileName.ToString
+            Me.Text = "Lumia TextPad - " & OpenFileDialog1.FileName
         End If
 
     End Sub
@@ -270,7 +270,7 @@ Partial Public Class TextPad
         End If
         SHAddToRecentDocs(SHARD_PATH, SaveFileDialog1.FileName)
         ListBox1.Items.Add(SaveFileDialog1.FileName)
-        Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName.ToString
+        Me.Text = "Lumia TextPad - " & SaveFileDialog1.FileName
     End Sub
 
     Private Sub ButtonX6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -285,7 +285,7 @@ Partial Public Class TextPad
             End Try
             SHAddToRecentDocs(SHARD_PATH, OpenFileDialog1.FileName)
             ListBox1.Items.Add(OpenFileDialog1.FileName)
-            Me.Text = "Lumia TextPad - " & OpenFileDialog1.FileName.ToString
+            Me.Text = "Lumia TextPad - " & OpenFileDialog1.FileName
         End If
     End Sub
 

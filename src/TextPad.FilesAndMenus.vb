@@ -268,7 +268,7 @@ Partial Public Class TextPad
             startpanel.Hide()
 
             'Add title to window according to saved file
-            Me.Text = "Lumia TextPad - " + SaveDoc.FileName.ToString
+            Me.Text = "Lumia TextPad - " + SaveDoc.FileName
         End If
     End Sub
 
@@ -305,7 +305,7 @@ Partial Public Class TextPad
             startpanel.Hide()
 
             'Add title to window according to opened file
-            Me.Text = "Lumia TextPad - " + OpenDoc.FileName.ToString
+            Me.Text = "Lumia TextPad - " + OpenDoc.FileName
 
         End If
     End Sub

@@ -39,7 +39,7 @@ Partial Public Class TextPad
         wndHandle = Me.Handle
         ' Returns an HRESULT, where zero means success. The value is not examined, so the form
         ' opens the same way whether or not the glass was extended.
-        Dim result As Integer = TextPad.DwmExtendFrameIntoClientArea(wndHandle, frameMargins)
+        TextPad.DwmExtendFrameIntoClientArea(wndHandle, frameMargins)
 
 
     End Sub
@@ -94,7 +94,7 @@ Partial Public Class TextPad
                 ListBox1.Items.Add(fileSave.FileName)
 
                 'Show new title
-                Me.Text = "Lumia TextPad" & " - " & fileSave.FileName.ToString
+                Me.Text = "Lumia TextPad" & " - " & fileSave.FileName
                 Me.Close()
             ElseIf answer = MsgBoxResult.No Then
                 ' No closes the form and discards the text without saving.
