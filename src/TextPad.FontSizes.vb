@@ -8,7 +8,7 @@ Partial Public Class TextPad
     ''' in the order ButtonX16, ButtonX17, ButtonX18, ButtonX19, and the first checked one wins, so
     ''' pressing Bold and Italic together gives Bold alone. The other size handlers below repeat
     ''' this body with only the size and the ButtonX2 text changed, so a change to the rules must be
-    ''' made in all eleven.
+    ''' made in all eleven here and in the five from 26 points up in TextPad.FilesAndMenus.vb.
     ''' </summary>
     Private Sub ButtonItem44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem44.Click
         ' Any failure jumps to the empty Catch and skips the ButtonX2 update. One example is no
@@ -326,7 +326,7 @@ Partial Public Class TextPad
         End Try
     End Sub
     ''' <summary>
-    ''' Largest size offered, 24 points. The style rules are the same as in the 8-point handler.
+    ''' The largest size in this file, 24 points. The style rules are those of the 8-point handler.
     ''' </summary>
     Private Sub ButtonItem34_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem34.Click
         Try
